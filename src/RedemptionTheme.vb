@@ -51,11 +51,6 @@ Public Class RedemptionForm
         G.DrawRectangle(Pens.Black, 0, 0, Width - 1, Height - 1)
     End Sub
 
-    Protected Overrides Sub OnTextChanged(e As EventArgs)
-        Invalidate()
-        MyBase.OnTextChanged(e)
-    End Sub
-
     Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
         If e.Button = MouseButtons.Left AndAlso e.Y < HeaderHeight Then
             Moving = True
@@ -133,11 +128,6 @@ Public Class RedemptionButton
     Protected Overrides Sub OnMouseLeave(e As EventArgs)
         SetState(MouseState.None)
         MyBase.OnMouseLeave(e)
-    End Sub
-
-    Protected Overrides Sub OnTextChanged(e As EventArgs)
-        Invalidate()
-        MyBase.OnTextChanged(e)
     End Sub
 
     Protected Overrides Sub OnPaint(e As PaintEventArgs)
