@@ -82,6 +82,9 @@ End Class
 Public Class RedemptionButton
     Inherits Control
 
+    ''' <summary>
+    ''' In the order of StringAlignment Near, Center, Far, which OnPaint casts it to.
+    ''' </summary>
     Public Enum HorizontalAlignment
         Left
         Center
