@@ -9,13 +9,17 @@ Public Class ProgramTests
     Public Sub ProgramOpensItsWindowAndKeepsRunning()
         Dim Start As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SolreLio.exe") & """") With {.UseShellExecute = False, .RedirectStandardError = True}
         Using Program As Process = Process.Start(Start)
-            Dim Search As New ProcessStartInfo("xdotool", "search --sync --onlyvisible --name ""BelnoVex Client""") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-            Using Finder As Process = Process.Start(Search)
-                Assert.True(Finder.WaitForExit(30000) AndAlso Finder.ExitCode = 0)
-            End Using
-            Thread.Sleep(2000)
-            Assert.False(Program.HasExited)
-            Program.Kill()
+            Try
+                Dim Search As New ProcessStartInfo("timeout", "30 xdotool search --sync --onlyvisible --name ""BelnoVex Client""") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+                Using Finder As Process = Process.Start(Search)
+                    Finder.WaitForExit()
+                    Assert.Equal(0, Finder.ExitCode)
+                End Using
+                Thread.Sleep(2000)
+                Assert.False(Program.HasExited)
+            Finally
+                If Not Program.HasExited Then Program.Kill()
+            End Try
             Assert.DoesNotContain("Exception", Program.StandardError.ReadToEnd())
         End Using
     End Sub
