@@ -8,21 +8,15 @@ Public Class Form4
     ''' Process.Start passes the URL to the shell, so it opens in the default browser.
     ''' </summary>
     Private Sub RedemptionLabel2_Click(sender As Object, e As EventArgs) Handles RedemptionLabel2.Click
-        Dim i_link As String
-        i_link = "https://images.example/profit/rig1.png"
-        Process.Start(i_link)
+        Process.Start("https://images.example/profit/rig1.png")
     End Sub
 
     Private Sub RedemptionLabel3_Click(sender As Object, e As EventArgs) Handles RedemptionLabel3.Click
-        Dim i_link As String
-        i_link = "https://images.example/profit/rig2.png"
-        Process.Start(i_link)
+        Process.Start("https://images.example/profit/rig2.png")
     End Sub
 
     Private Sub RedemptionLabel4_Click(sender As Object, e As EventArgs) Handles RedemptionLabel4.Click
-        Dim i_link As String
-        i_link = "https://images.example/profit/rig3.png"
-        Process.Start(i_link)
+        Process.Start("https://images.example/profit/rig3.png")
     End Sub
 
     ''' <summary>
